@@ -21,8 +21,9 @@ Namespace MonoSerial
         Private Sub Pump_Tick(sender As Object, e As EventArgs) Handles Pump.Tick
             If Not Port.IsOpen OrElse Port.BytesToRead = 0 Then Exit Sub
             Const Hidden As BindingFlags = BindingFlags.Instance Or BindingFlags.NonPublic
-            Dim args As Object = Activator.CreateInstance(GetType(SerialDataReceivedEventArgs), Hidden, Nothing, New Object() {SerialData.Chars}, Nothing)
-            GetType(SerialPort).GetMethod("OnDataReceived", Hidden).Invoke(Port, New Object() {args})
+            Dim argsType As Type = GetType(SerialDataReceivedEventArgs)
+            Dim args As Object = Activator.CreateInstance(argsType, Hidden, Nothing, New Object() {SerialData.Chars}, Nothing)
+            GetType(SerialPort).GetMethod("OnDataReceived", Hidden, Nothing, New Type() {argsType}, Nothing).Invoke(Port, New Object() {args})
         End Sub
     End Module
 
