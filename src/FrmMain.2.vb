@@ -191,7 +191,7 @@ Partial Friend Class FrmMain
 		bSetDTransMode = True
 		
 		TxtAddress.Text = HoldRegs(37)
-		BaudIndex = HoldRegs(38)
+		BaudIndex = HoldRegs(38) - 1
 		CboBaudRate.SelectedIndex = BaudIndex
 		ParityIndex = HoldRegs(39)
 		CboParity.SelectedIndex = ParityIndex
