@@ -12,7 +12,7 @@ dotnet build src -nologo -v q
 export MONO_CONFIG="$(mktemp)"
 sed '/dll="MonoPosixHelper"/i <dllmap dll="MonoPosixHelper" os="!windows"><dllentry dll="libc.so.6" name="set_signal" target="isatty"/></dllmap>' \
   /etc/mono/config > "$MONO_CONFIG"
-trap 'kill $(jobs -p) 2>/dev/null; rm -f "$MONO_CONFIG"' EXIT
+trap 'rc=$?; kill $(jobs -p) 2>/dev/null || true; rm -f "$MONO_CONFIG"; exit $rc' EXIT
 if [ -z "${DISPLAY:-}" ]; then
   Xvfb :99 -screen 0 1024x768x24 >/dev/null 2>&1 &
   export DISPLAY=:99
@@ -21,7 +21,7 @@ fi
 
 case "${1:-}" in
   test)
-    dotnet test tests -nologo
+    dotnet test tests -nologo "${@:2}"
     ;;
   --no-device)
     mono src/bin/Debug/net48/PelmeNo.exe
