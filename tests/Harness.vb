@@ -140,6 +140,7 @@ Friend Class Device
 
     Sub New(ParamArray values() As String)
         Dim exe As String = Path.Combine(RepoRoot, "stubs/Anemometer/bin/Debug/net48/Anemometer.exe")
+        File.Delete(Port)
         Socat = Start("socat", "pty,link=" & Port & ",raw,echo=0 ""EXEC:mono " & exe & " " & String.Join(" ", values).Replace(",", "\,") & """", Lines)
         WaitForLog("ready at address")
     End Sub
@@ -192,6 +193,9 @@ Friend Class Peer
     Private ReadOnly Stream As FileStream
 
     Sub New()
+        ' A link that a killed socat left behind would look like the new one.
+        File.Delete(Port)
+        File.Delete(Far)
         Socat = Device.Start("socat", "pty,link=" & Port & ",raw,echo=0 pty,link=" & Far & ",raw,echo=0", New List(Of String))
         WaitFor("the pty pair", Function() File.Exists(Far) AndAlso File.Exists(Port))
         Stream = New FileStream(Far, FileMode.Open, FileAccess.ReadWrite)
