@@ -40,12 +40,18 @@ Friend Module Ui
         End Get
     End Property
 
+    ''' <summary>Runs f on the UI thread; a UI thread that a fault keeps busy fails the test.</summary>
     Function Run(Of T)(f As Func(Of T)) As T
-        Return CType(Started().Invoke(f), T)
+        Dim call_ As IAsyncResult = Started().BeginInvoke(f)
+        If Not call_.AsyncWaitHandle.WaitOne(30000) Then Throw New TimeoutException("the UI thread is busy")
+        Return CType(Marshal.EndInvoke(call_), T)
     End Function
 
     Sub Run(a As Action)
-        Started().Invoke(a)
+        Run(Function()
+                a()
+                Return True
+            End Function)
     End Sub
 
     ''' <summary>For a click that opens a modal dialog: returns without waiting for it.</summary>
