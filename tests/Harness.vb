@@ -42,7 +42,8 @@ Friend Module Ui
 
     ''' <summary>Runs f on the UI thread; a UI thread that a fault keeps busy fails the test.</summary>
     Function Run(Of T)(f As Func(Of T)) As T
-        Dim call_ As IAsyncResult = Started().BeginInvoke(f)
+        If Not Started().InvokeRequired Then Return f()
+        Dim call_ As IAsyncResult = Marshal.BeginInvoke(f)
         If Not call_.AsyncWaitHandle.WaitOne(30000) Then Throw New TimeoutException("the UI thread is busy")
         Return CType(Marshal.EndInvoke(call_), T)
     End Function
