@@ -90,7 +90,7 @@ Module Modbus
         Next
     End Sub
 
-    Public Sub OpenComPort1(ByVal Port As String, ByVal Baud As Integer, ByVal DataBits As Integer, ByVal Parity As String, ByVal StopBits As Integer)
+    Public Sub OpenComPort1(ByVal Port As String, ByVal Baud As String, ByVal DataBits As Integer, ByVal Parity As String, ByVal StopBits As Integer)
         On Error GoTo OpenError
 
         With FrmMain.Comm1
