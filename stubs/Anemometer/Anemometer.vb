@@ -1,7 +1,7 @@
 ' Stand-in for the wind sensor: a Modbus RTU slave on standard input and output, so that socat
 ' can put it behind a virtual serial port. It answers functions 1, 3, 5 and 16 for its own
 ' address with a correct CRC, stores every write and logs each request and reply on standard
-' error. Arguments: address=N, N=value for register N, c N=value for coil N (as cN=1), and for
+' error. Arguments: address=N, N=value for register N, cN=value for coil N, and for
 ' registers 1 and 2 a list N=a,b,c that steps one value per read of register 1.
 Imports System.IO
 
