@@ -219,6 +219,8 @@ SaveError:
 	
 	Public Sub mnuSaveAs_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnuSaveAs.Click
 		Dim savefile As SaveFileDialog = New SaveFileDialog()
+		On Error GoTo SaveError
+
 		ReadDisplay()
 		
 		savefile.Title = "Save SetUp File"
@@ -232,6 +234,10 @@ SaveError:
 			gSourceFile = savefile.FileName
 			SaveAFile()
 		End If
+		Exit Sub
+
+SaveError:
+		MsgBox("Error writing to file", MsgBoxStyle.OkOnly, "SAVE ERROR")
 	End Sub
 	
 	Private Sub Comms_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Comms.Click
@@ -324,14 +330,14 @@ SaveError:
 			' back.
 			HoldRegs(9) = ChkWindSpeed1.CheckState
 			' Speed is stored scaled by HoldRegs(29), e.g. 12.5 typed with a scale of 10 is
-			' written as 125.
-			HoldRegs(10) = (CDbl(TxtWSLess1.Text) * HoldRegs(29))
-			HoldRegs(11) = (CDbl(TxtWSGreater1.Text) * HoldRegs(29))
-			HoldRegs(12) = CInt(TxtWSpeedPeriod1.Text)
+			' written as 125. Val gives 0 for an empty or non-numeric box, as in frmTrans.
+			HoldRegs(10) = (Val(TxtWSLess1.Text) * HoldRegs(29))
+			HoldRegs(11) = (Val(TxtWSGreater1.Text) * HoldRegs(29))
+			HoldRegs(12) = Val(TxtWSpeedPeriod1.Text)
 			HoldRegs(13) = ChkWindDir1.CheckState
-			HoldRegs(14) = CInt(TxtWDirLess1.Text)
-			HoldRegs(15) = CInt(TxtWDirGreater1.Text)
-			HoldRegs(16) = CInt(TxtWDirPeriod1.Text)
+			HoldRegs(14) = Val(TxtWDirLess1.Text)
+			HoldRegs(15) = Val(TxtWDirGreater1.Text)
+			HoldRegs(16) = Val(TxtWDirPeriod1.Text)
 			If Alarm1_COM1.Checked Then
 				HoldRegs(17) = 1
 			Else
@@ -345,13 +351,13 @@ SaveError:
 		
 		If bDLAlarm2 And Not skip Then
 			HoldRegs(19) = ChkWindSpeed2.CheckState
-			HoldRegs(20) = CDbl(TxtWSLess2.Text) * HoldRegs(29)
-			HoldRegs(21) = CDbl(TxtWSGreater2.Text) * HoldRegs(29)
-			HoldRegs(22) = CInt(TxtWSpeedPeriod2.Text)
+			HoldRegs(20) = Val(TxtWSLess2.Text) * HoldRegs(29)
+			HoldRegs(21) = Val(TxtWSGreater2.Text) * HoldRegs(29)
+			HoldRegs(22) = Val(TxtWSpeedPeriod2.Text)
 			HoldRegs(23) = ChkWindDir2.CheckState
-			HoldRegs(24) = CInt(TxtWDirLess2.Text)
-			HoldRegs(25) = CInt(TxtWDirGreater2.Text)
-			HoldRegs(26) = CInt(TxtWDirPeriod2.Text)
+			HoldRegs(24) = Val(TxtWDirLess2.Text)
+			HoldRegs(25) = Val(TxtWDirGreater2.Text)
+			HoldRegs(26) = Val(TxtWDirPeriod2.Text)
 			If Alarm2_COM1.Checked Then
 				HoldRegs(27) = 1
 			Else

@@ -133,6 +133,13 @@ Public Class JobTests
                     m.Command5.PerformClick()
                 End Sub)
             dev.WaitForLog("write registers 19..27 = 0 40 85 3 1 20 40 6 0")
+            ' An emptied box is sent as 0.
+            Run(Sub()
+                    m.TxtWSpeedPeriod2.Text = ""
+                    m.Command5.PerformClick()
+                End Sub)
+            dev.WaitForLog("write registers 19..27 = 0 40 85 0 1 20 40 6 0")
+            Run(Sub() m.TxtWSpeedPeriod2.Text = "3")
         End Using
     End Sub
 
@@ -253,6 +260,11 @@ Public Class JobTests
             End Sub)
         Assert.NotEqual(first, IO.File.ReadAllBytes(file))
         IO.File.Delete(file)
+        ' An emptied alarm box is reported, by Save As as by Save.
+        Run(Sub() m.TxtWSLess1.Text = "")
+        Post(Sub() m.mnuSaveAs.PerformClick())
+        CloseMessage("SAVE ERROR")
+        Run(Sub() m.TxtWSLess1.Text = "0")
     End Sub
 
     <Fact>
