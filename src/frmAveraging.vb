@@ -9,10 +9,10 @@ Public Class frmAveraging
         Label10.Text = FrmMain.txtSpeedUnits.Text
 
         'average them
-        cosinst = lblSPDinst.Text * Math.Cos(lblDIRinst.Text * (Math.PI / 180))
+        cosinst = Val(lblSPDinst.Text) * Math.Cos(Val(lblDIRinst.Text) * (Math.PI / 180))
         ' Averaging speed-weighted vectors rather than angles keeps 350° and 10° from averaging to
         ' 180°.
-        sininst = lblSPDinst.Text * Math.Sin(lblDIRinst.Text * (Math.PI / 180))
+        sininst = Val(lblSPDinst.Text) * Math.Sin(Val(lblDIRinst.Text) * (Math.PI / 180))
 
         ' Weights the new vector 1/N and the history (N-1)/N; at N=50 a reading counts 0.02, and
         ' at N=1 there is no smoothing.

@@ -318,12 +318,14 @@ Public Class JobTests
     <Fact>
     Sub Averaging_takes_the_vector_mean()
         Using dev As New Device("1=100", "2=350,10", "29=10")
-            Connect(Device.Port)
             Dim m As FrmMain = Main
-            WaitFor("the speed", Function() m.TxtWindSpeed.Text = "10")
+            ' Opened before the readings, while the speed shows NaN.
+            Run(Sub() Array.Clear(Modbus.HoldRegs, 0, Modbus.HoldRegs.Length))
             Run(Sub() m.Button2.PerformClick())
             Dim avg As frmAveraging = CType(WaitForForm("Averaging"), frmAveraging)
             Run(Sub() avg.NumericUpDown1.Value = 2)
+            WaitFor("a tick before the readings", Function() avg.lblSPDinst.Text = "NaN")
+            Connect(Device.Port)
             WaitFor("the mean speed", Function() Val(avg.lblSPDavg.Text) >= 9.5)
             ' 350 and 10 degrees average to north, not to 180.
             Dim direction As Double = Run(Function() Val(avg.lblDIRavg.Text))
