@@ -77,16 +77,17 @@ Err:
     Private Sub Data_Received(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Comm1.DataReceived
         Dim i As Short
         Dim All As Short
+        Static Stage As Short
 
         ' The handler can run after the port has been closed, and reading a closed SerialPort
         ' throws, so this returns early.
         If Comm1.IsOpen = False Then Exit Sub
 
         i = 0
-        ' Only replies whose first byte equals PollAddress are kept. Stage 0 starts each event
-        ' with a fresh frame.
+        ' Only replies whose first byte equals PollAddress are kept. Stage is 0 only on the first
+        ' event, so a frame that arrives over several events is completed on a later one.
         All = PollAddress
-        ReadComPort_Modbus(i, All, 0)
+        ReadComPort_Modbus(i, All, Stage)
 
     End Sub
     '-------------------------------------------------------------------------------------------
@@ -105,9 +106,9 @@ Err:
 
         MsgComplete = 0
 
-        ' Returns only after one frame with a matching CRC has been stored. Frames that fail any
-        ' check are dropped and reading carries on.
-        While MsgComplete = 0
+        ' Returns once one frame with a matching CRC has been stored, or once no more bytes wait.
+        ' Frames that fail any check are dropped and reading carries on.
+        While MsgComplete = 0 AndAlso Comm1.IsOpen AndAlso Comm1.BytesToRead > 0
 
             If Stage = 0 Then
                 Pointer = 0     'points to next data byte
@@ -223,7 +224,8 @@ Err:
 
         ReadComPort_Modbus = MsgComplete
 
-        skip = False
+        ' The request stays outstanding until its whole reply is in.
+        If MsgComplete = 1 Then skip = False
 
     End Function
 

@@ -19,6 +19,8 @@ Public Class FaultTests
             ' Register value 555 from address 1, in two pieces.
             peer.Send(1, 3, 2)
             Thread.Sleep(300)
+            ' Half a reply leaves the window live and the request outstanding.
+            Assert.True(Run(Function() Modbus.skip AndAlso Modbus.HoldRegs(reg) = 0))
             peer.Send(2, &H2B, &HF9, &H3B)
             WaitFor("the whole reply", Function() Modbus.HoldRegs(reg) = 555)
             Assert.Equal(0, Run(Function() Modbus.HoldRegs(reg + 1)))
