@@ -79,6 +79,10 @@ Err:
         Dim All As Short
         Static Stage As Short
 
+        ' The port raises this on a worker thread; the reply is read on the UI thread, which owns
+        ' the text boxes.
+        If InvokeRequired Then BeginInvoke(New EventHandler(AddressOf Data_Received), eventSender, eventArgs) : Exit Sub
+
         ' The handler can run after the port has been closed, and reading a closed SerialPort
         ' throws, so this returns early.
         If Comm1.IsOpen = False Then Exit Sub
