@@ -56,6 +56,8 @@ Friend Class FrmComms
 		
         ports = System.IO.Ports.SerialPort.GetPortNames
         CboPort.Items.AddRange(ports)
+        ' The port in use stays chosen, so OK without a new choice reopens it.
+        If FrmMain.Comm1.IsOpen Then CboPort.SelectedItem = FrmMain.Comm1.PortName
 	End Sub
 	Private Sub TxtAddress_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles TxtAddress.TextChanged
 		

@@ -38,6 +38,15 @@ Public Class JobTests
                     Assert.Equal(IO.Ports.Parity.Even, m.Comm1.Parity)
                     Assert.Equal(7S, Modbus.PollAddress)
                 End Sub)
+            ' Opened again and left as it is, the dialog keeps the port in use.
+            WaitFor("the dialog to close", Function() comms.IsDisposed)
+            Run(Sub() m.Comms.PerformClick())
+            comms = CType(WaitForForm("Communication Setup"), FrmComms)
+            ' Mono cannot reopen a pty with parity set.
+            Run(Sub() comms.CboParity.SelectedItem = "NONE")
+            Post(Sub() comms.Command1.PerformClick())
+            WaitFor("the dialog to close", Function() comms.IsDisposed)
+            Assert.True(Run(Function() m.Comm1.IsOpen AndAlso m.Comm1.PortName = Device.Port))
         End Using
     End Sub
 
