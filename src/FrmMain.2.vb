@@ -516,8 +516,8 @@ SaveError:
 		gAddress = HoldRegs(37)
 		gBaudRate = HoldRegs(38)
 		If HoldRegs(39) = 0 Then gsParity = "NONE"
-		If HoldRegs(39) = 1 Then gsParity = "EVEN"
-		If HoldRegs(39) = 2 Then gsParity = "ODD"
+		If HoldRegs(39) = 1 Then gsParity = "ODD"
+		If HoldRegs(39) = 2 Then gsParity = "EVEN"
 		
 	End Sub
 	

@@ -240,7 +240,7 @@ Public Class JobTests
         Using dev As New Device("29=10", "37=5", "38=4", "39=2")
             Connect(Device.Port)
             Dim m As FrmMain = Main
-            WaitFor("the comm registers", Function() Modbus.HoldRegs(39) = 2)
+            WaitFor("the comm registers", Function() Modbus.gsParity = "EVEN")
             Run(Sub()
                     m.Button1.PerformClick()
                     Assert.Equal({"5", "19200", "EVEN"}, {m.TxtAddress.Text, m.CboBaudRate.Text, m.CboParity.Text})
