@@ -144,7 +144,7 @@ Partial Friend Class FrmMain
 		loadfile.Title = "Open SetUp File"
 		loadfile.Filter = "All files (*.SUF)|*.SUF"
 		loadfile.FilterIndex = 2
-		loadfile.ShowDialog()
+		If loadfile.ShowDialog() = DialogResult.Cancel Then Exit Sub
 		gSourceFile = loadfile.FileName
 
 		' Dir returns the bare name only if the file exists; an empty name, or one not found in

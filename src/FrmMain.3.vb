@@ -256,7 +256,7 @@ Err:
         If Val(TxtWindDirection.Text) < 0 Then TxtWindDirection.Text = "0" : Exit Sub
         If Val(TxtWindDirection.Text) > 360 Then TxtWindDirection.Text = "360" : Exit Sub
 
-        If Val(TxtWindDirection.Text) >= 0 And Val(TxtWindDirection.Text) < 360 Then
+        If Val(TxtWindDirection.Text) >= 0 And Val(TxtWindDirection.Text) <= 360 Then
             Line3.BorderColor = Color.Blue
             Line4.BorderColor = Color.Blue
             Line5.BorderColor = Color.Blue
@@ -276,8 +276,9 @@ Err:
     Private Sub TxtWindSpeed_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles TxtWindSpeed.TextChanged
         Dim Percentage As Integer
 
-        ' A zero speed or a zero high setting shows an empty bar.
-        If Val(TxtWindSpeed.Text) <> 0 And Val(txtTransHi.Text) <> 0 Then
+        ' A zero speed, a zero high setting or a high setting equal to the low one shows an empty
+        ' bar.
+        If Val(TxtWindSpeed.Text) <> 0 And Val(txtTransHi.Text) <> 0 And Val(txtTransHi.Text) <> Val(txtTransLo.Text) Then
             ' This is speed as a percentage of the transducer low-to-high span. With low 0, high
             ' 50 and speed 20 the result is 40. Assigning to Integer rounds the result.
             Percentage = ((Val(TxtWindSpeed.Text) - Val(txtTransLo.Text)) / (Val(txtTransHi.Text) - Val(txtTransLo.Text))) * 100

@@ -61,11 +61,6 @@ Public Class FaultTests
     <Fact>
     Sub Load_reports_a_file_it_cannot_read()
         Dim m As FrmMain = Main
-        Post(Sub() m.mnuLoad.PerformClick())
-        Dim dialog As Form = WaitForForm("Open SetUp File")
-        Run(Sub() Controls(Of Button)(dialog).First(Function(b) b.Text = "Cancel").PerformClick())
-        CloseMessage("LOAD ERROR")
-
         Dim file As String = NewSetupFile()
         IO.File.WriteAllText(file, "not a setup file")
         Post(Sub() m.mnuLoad.PerformClick())
