@@ -1,7 +1,6 @@
 Option Strict Off
 Option Explicit On
 
-Imports Microsoft.VisualBasic.PowerPacks.Printing.Compatibility.VB6
 Partial Friend Class FrmMain
 	Inherits System.Windows.Forms.Form
 	
