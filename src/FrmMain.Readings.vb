@@ -263,13 +263,13 @@ Err:
             ' Angle 0 points up and turns clockwise. X uses sine and Y subtracts cosine because
             ' screen Y grows downward. For example, 90 degrees puts the tip 500 twips right of X1
             ' at the same height. Lengths are worked in twips and converted back to pixels.
-            Line3.X2 = VB6.TwipsToPixelsX(VB6.PixelsToTwipsX(Line3.X1) + 500 * Math.Sin(Val(TxtWindDirection.Text) * 3.14159265358979 / 180))
-            Line3.Y2 = VB6.TwipsToPixelsY(VB6.PixelsToTwipsY(Line3.Y1) - 500 * Math.Cos(Val(TxtWindDirection.Text) * 3.14159265358979 / 180))  'TOP is LESS
+            Line3.X2 = VB6.TwipsToPixelsX(VB6.PixelsToTwipsX(Line3.X1) + 500 * Math.Sin(Val(TxtWindDirection.Text) * Math.PI / 180))
+            Line3.Y2 = VB6.TwipsToPixelsY(VB6.PixelsToTwipsY(Line3.Y1) - 500 * Math.Cos(Val(TxtWindDirection.Text) * Math.PI / 180))  'TOP is LESS
             ' The two head strokes are 200 twips long, at 20 degrees each side of the shaft.
-            Line4.X2 = VB6.TwipsToPixelsX(VB6.PixelsToTwipsX(Line4.X1) + 200 * Math.Sin((Val(TxtWindDirection.Text) + 20) * 3.14159265358979 / 180))
-            Line4.Y2 = VB6.TwipsToPixelsY(VB6.PixelsToTwipsY(Line4.Y1) - 200 * Math.Cos((Val(TxtWindDirection.Text) + 20) * 3.14159265358979 / 180))  'TOP is LESS
-            Line5.X2 = VB6.TwipsToPixelsX(VB6.PixelsToTwipsX(Line5.X1) + 200 * Math.Sin((Val(TxtWindDirection.Text) - 20) * 3.14159265358979 / 180))
-            Line5.Y2 = VB6.TwipsToPixelsY(VB6.PixelsToTwipsY(Line5.Y1) - 200 * Math.Cos((Val(TxtWindDirection.Text) - 20) * 3.14159265358979 / 180))  'TOP is LESS
+            Line4.X2 = VB6.TwipsToPixelsX(VB6.PixelsToTwipsX(Line4.X1) + 200 * Math.Sin((Val(TxtWindDirection.Text) + 20) * Math.PI / 180))
+            Line4.Y2 = VB6.TwipsToPixelsY(VB6.PixelsToTwipsY(Line4.Y1) - 200 * Math.Cos((Val(TxtWindDirection.Text) + 20) * Math.PI / 180))  'TOP is LESS
+            Line5.X2 = VB6.TwipsToPixelsX(VB6.PixelsToTwipsX(Line5.X1) + 200 * Math.Sin((Val(TxtWindDirection.Text) - 20) * Math.PI / 180))
+            Line5.Y2 = VB6.TwipsToPixelsY(VB6.PixelsToTwipsY(Line5.Y1) - 200 * Math.Cos((Val(TxtWindDirection.Text) - 20) * Math.PI / 180))  'TOP is LESS
         End If
     End Sub
 
