@@ -75,8 +75,6 @@ Err:
     End Sub
 
     Private Sub Data_Received(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Comm1.DataReceived
-        Dim i As Short
-        Dim All As Short
         Static Stage As Short
 
         ' The port raises this on a worker thread; the reply is read on the UI thread, which owns
@@ -87,11 +85,9 @@ Err:
         ' throws, so this returns early.
         If Comm1.IsOpen = False Then Exit Sub
 
-        i = 0
         ' Only replies whose first byte equals PollAddress are kept. Stage is 0 only on the first
         ' event, so a frame that arrives over several events is completed on a later one.
-        All = PollAddress
-        ReadComPort_Modbus(i, All, Stage)
+        ReadComPort_Modbus(0, PollAddress, Stage)
 
     End Sub
     '-------------------------------------------------------------------------------------------
@@ -104,7 +100,6 @@ Err:
         Static CharCount As Short
         Static MsgLen As Short
         Static ExpectedLen As Short
-        Dim DataByte As Object
         Dim DataVal As Short
         Dim SkipFlag As Short
 
@@ -129,16 +124,15 @@ Err:
                 If Comm1.IsOpen = True Then
                     If Comm1.BytesToRead <> 0 Then
                         RxCharCount = Comm1.BytesToRead
-                        DataByte = Comm1.ReadByte()
+                        DataVal = Comm1.ReadByte()
                         ' Str puts a leading space before non-negative numbers, so bytes show in
                         ' decimal with extra spacing.
-                        txtRx.Text = txtRx.Text & " " & Str(DataByte)
-                        DataVal = DataByte
+                        txtRx.Text = txtRx.Text & " " & Str(DataVal)
                         SkipFlag = -1
 
                         If Pointer = 0 Then
                             MsgLen = 0
-                            'DataByte MUST be the RTU device number, otherwise disregard everything. It it's a "POLLALL" message, check for the 0 byte.
+                            'DataVal MUST be the RTU device number, otherwise disregard everything. It it's a "POLLALL" message, check for the 0 byte.
                             If DataVal = iRTU Then
                                 InBuf(Pointer) = DataVal
                             Else
@@ -150,7 +144,7 @@ Err:
                         End If
 
                         If Pointer = 1 Then
-                            'DataByte MUST be the Function Code, otherwise stop the count
+                            'DataVal MUST be the Function Code, otherwise stop the count
                             Select Case DataVal
                                 Case 1 To 6, 15, 16
                                     InBuf(Pointer) = DataVal
