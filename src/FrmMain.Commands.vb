@@ -497,11 +497,11 @@ SaveError:
 		If (CoilStatus(1) And 1) = 1 Then
 			AL1_Mode.Text = "ON"
 			AL1_Mode.ForeColor = Drawing.Color.Red
-			ChkRelay10.Enabled = False
+			ChkRelay1.Enabled = False
 		Else
 			AL1_Mode.Text = "OFF"
 			AL1_Mode.ForeColor = Drawing.Color.Black
-			ChkRelay10.Enabled = True
+			ChkRelay1.Enabled = True
 		End If
 		If (CoilStatus(1) And 2) = 2 Then
 			AL2_Mode.Text = "ON"

@@ -34,7 +34,7 @@ Partial Class FrmMain
         Me.txtSpeedUnits = New System.Windows.Forms.TextBox()
         Me.TxtWindSpeed = New System.Windows.Forms.TextBox()
         Me.TxtWindDirection = New System.Windows.Forms.TextBox()
-        Me.ChkRelay10 = New System.Windows.Forms.CheckBox()
+        Me.ChkRelay1 = New System.Windows.Forms.CheckBox()
         Me.ChkRelay2 = New System.Windows.Forms.CheckBox()
         Me.TxtMaxSpeed = New System.Windows.Forms.TextBox()
         Me.TxtMinSpeed = New System.Windows.Forms.TextBox()
@@ -186,7 +186,7 @@ Partial Class FrmMain
         Me.Frame6.Controls.Add(Me.txtSpeedUnits)
         Me.Frame6.Controls.Add(Me.TxtWindSpeed)
         Me.Frame6.Controls.Add(Me.TxtWindDirection)
-        Me.Frame6.Controls.Add(Me.ChkRelay10)
+        Me.Frame6.Controls.Add(Me.ChkRelay1)
         Me.Frame6.Controls.Add(Me.ChkRelay2)
         Me.Frame6.Controls.Add(Me.TxtMaxSpeed)
         Me.Frame6.Controls.Add(Me.TxtMinSpeed)
@@ -446,17 +446,17 @@ Partial Class FrmMain
         Me.TxtWindDirection.TabIndex = 24
         Me.TxtWindDirection.Text = "FAIL"
         Me.TxtWindDirection.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
-        'ChkRelay10
-        Me.ChkRelay10.BackColor = System.Drawing.SystemColors.Control
-        Me.ChkRelay10.Cursor = System.Windows.Forms.Cursors.Default
-        Me.ChkRelay10.ForeColor = System.Drawing.SystemColors.ControlText
-        Me.ChkRelay10.Location = New System.Drawing.Point(184, 160)
-        Me.ChkRelay10.Name = "ChkRelay10"
-        Me.ChkRelay10.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me.ChkRelay10.Size = New System.Drawing.Size(94, 17)
-        Me.ChkRelay10.TabIndex = 23
-        Me.ChkRelay10.Text = "Force Relay 1"
-        Me.ChkRelay10.UseVisualStyleBackColor = False
+        'ChkRelay1
+        Me.ChkRelay1.BackColor = System.Drawing.SystemColors.Control
+        Me.ChkRelay1.Cursor = System.Windows.Forms.Cursors.Default
+        Me.ChkRelay1.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.ChkRelay1.Location = New System.Drawing.Point(184, 160)
+        Me.ChkRelay1.Name = "ChkRelay1"
+        Me.ChkRelay1.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.ChkRelay1.Size = New System.Drawing.Size(94, 17)
+        Me.ChkRelay1.TabIndex = 23
+        Me.ChkRelay1.Text = "Force Relay 1"
+        Me.ChkRelay1.UseVisualStyleBackColor = False
         'ChkRelay2
         Me.ChkRelay2.BackColor = System.Drawing.SystemColors.Control
         Me.ChkRelay2.Cursor = System.Windows.Forms.Cursors.Default
@@ -1534,7 +1534,7 @@ Partial Class FrmMain
     Public WithEvents txtSpeedUnits As System.Windows.Forms.TextBox
     Public WithEvents TxtWindSpeed As System.Windows.Forms.TextBox
     Public WithEvents TxtWindDirection As System.Windows.Forms.TextBox
-    Public WithEvents ChkRelay10 As System.Windows.Forms.CheckBox
+    Public WithEvents ChkRelay1 As System.Windows.Forms.CheckBox
     Public WithEvents ChkRelay2 As System.Windows.Forms.CheckBox
     Public WithEvents TxtMaxSpeed As System.Windows.Forms.TextBox
     Public WithEvents TxtMinSpeed As System.Windows.Forms.TextBox

@@ -83,13 +83,10 @@ Partial Class FrmMain
         CalVal = Check1.CheckState
         bDLCal = True
     End Sub
-    ''' <summary>
-    ''' Although named for relay 1, this handler is wired to ChkRelay10.
-    ''' </summary>
-    Private Sub ChkRelay1_CheckStateChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles ChkRelay10.CheckStateChanged
+    Private Sub ChkRelay1_CheckStateChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles ChkRelay1.CheckStateChanged
         ' Only Checked forces the relay. Indeterminate is treated the same as Unchecked and gives
         ' 0.
-        If ChkRelay10.CheckState = System.Windows.Forms.CheckState.Checked Then
+        If ChkRelay1.CheckState = System.Windows.Forms.CheckState.Checked Then
             Force1 = 1
         Else
             Force1 = 0

@@ -69,7 +69,7 @@ Public Class JobTests
                     Assert.True(m.DTransMode1.Checked)
                     Assert.Equal("5", m.txtOffset.Text)
                     Assert.Equal(Drawing.Color.Red, m.AL1_Mode.ForeColor)
-                    Assert.False(m.ChkRelay10.Enabled)
+                    Assert.False(m.ChkRelay1.Enabled)
                     Assert.Equal("OFF", m.AL2_Mode.Text)
                     Assert.True(m.ChkRelay2.Enabled)
                     ' 90 degrees: the arrow's shaft runs right of its start, level.
@@ -226,9 +226,9 @@ Public Class JobTests
         Using dev As New Device("29=10")
             Connect(Device.Port)
             Dim m As FrmMain = Main
-            Run(Sub() m.ChkRelay10.CheckState = CheckState.Checked)
+            Run(Sub() m.ChkRelay1.CheckState = CheckState.Checked)
             dev.WaitForLog("write coil 3 = 1")
-            Run(Sub() m.ChkRelay10.CheckState = CheckState.Unchecked)
+            Run(Sub() m.ChkRelay1.CheckState = CheckState.Unchecked)
             dev.WaitForLog("write coil 3 = 0")
             Run(Sub() m.ChkRelay2.CheckState = CheckState.Checked)
             dev.WaitForLog("write coil 4 = 1")
