@@ -4,8 +4,6 @@ Imports System.IO.Ports
 Partial Friend Class FrmMain
     Inherits System.Windows.Forms.Form
 
-    'Required by the Windows Form Designer
-
     Sub DisplayValues()
 
         ' Alarms is read at indexes 1 and 2 only, one block per alarm.
@@ -52,12 +50,12 @@ Partial Friend Class FrmMain
             FilePut(1, Alarm.Alarms(i))
         Next
 
-        FilePut(1, HoldRegs(30))    'Wind Speed average
-        FilePut(1, HoldRegs(31))    'wind Direction average
-        FilePut(1, HoldRegs(32))    'RS485 address, baudrate, parity setting
-        FilePut(1, HoldRegs(33))    'Line Resistance setting
-        FilePut(1, HoldRegs(34))    'Transducer high setting
-        FilePut(1, HoldRegs(35))    'Transducer low setting
+        FilePut(1, HoldRegs(30))    'Speed units
+        FilePut(1, HoldRegs(31))    'Low transmit speed
+        FilePut(1, HoldRegs(32))    'High transmit speed
+        FilePut(1, HoldRegs(33))    'Speed output format
+        FilePut(1, HoldRegs(34))    'Direction offset
+        FilePut(1, HoldRegs(35))    'Direction output format
         ' HoldRegs(36) is not saved.
         FilePut(1, HoldRegs(37))    'xMD Address
         FilePut(1, HoldRegs(38))    'Baud rate code
