@@ -110,7 +110,7 @@ Friend Module Ui
         Return Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N") & ".SUF")
     End Function
 
-    ''' <summary>Job 2's own path: Comms menu, port, address 1, OK; registers start cleared.</summary>
+    ''' <summary>The user's own path: Comms menu, port, address 1, OK; registers start cleared.</summary>
     Sub Connect(port As String)
         Dim main As FrmMain = Ui.Main
         Run(Sub()
