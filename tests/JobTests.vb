@@ -348,11 +348,16 @@ Public Class JobTests
         Run(Sub() PelmeNo.My.MyProject.Forms.FrmMain.Hide())
         Dim exe As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "PelmeNo.exe")
         Using program As Process = Process.Start(New ProcessStartInfo("mono", """" & exe & """") With {.UseShellExecute = False})
-            Dim xdotool As New ProcessStartInfo("xdotool", "search --sync --onlyvisible --limit 1 --name ""Anemometer Alarm Configurator"" windowfocus %1 sleep 1 key alt+f sleep 1 key x") With {.UseShellExecute = False}
-            Using keys As Process = Process.Start(xdotool)
-                keys.WaitForExit(30000)
-            End Using
-            Assert.True(program.WaitForExit(20000), "the program is still running")
+            ' The keys are sent again while the program runs: the first search can still meet the hidden
+            ' window above before X has unmapped it, and a slow start can open the menu after the x.
+            Dim xdotool As New ProcessStartInfo("xdotool", "search --sync --onlyvisible --limit 1 --name ""Anemometer Alarm Configurator"" windowfocus %1 key Escape sleep 1 key alt+f sleep 1 key x") With {.UseShellExecute = False}
+            For attempt As Integer = 1 To 5
+                Using keys As Process = Process.Start(xdotool)
+                    keys.WaitForExit(30000)
+                End Using
+                If program.WaitForExit(5000) Then Exit For
+            Next
+            Assert.True(program.HasExited, "the program is still running")
             Assert.Equal(0, program.ExitCode)
         End Using
     End Sub
