@@ -350,11 +350,16 @@ Public Class JobTests
         Using program As Process = Process.Start(New ProcessStartInfo("mono", """" & exe & """") With {.UseShellExecute = False})
             ' The keys are sent again while the program runs: the first search can still meet the hidden
             ' window above before X has unmapped it, and a slow start can open the menu after the x.
-            Dim xdotool As New ProcessStartInfo("xdotool", "search --sync --onlyvisible --limit 1 --name ""Anemometer Alarm Configurator"" windowfocus %1 key Escape sleep 1 key alt+f sleep 1 key x") With {.UseShellExecute = False}
+            ' The keys go in a call of their own: sent to a found window, the release of x would go to
+            ' the window that the x has closed, fail, and leave x held down for the windows that follow.
+            Dim focus As New ProcessStartInfo("xdotool", "search --sync --onlyvisible --limit 1 --name ""Anemometer Alarm Configurator"" windowfocus %1") With {.UseShellExecute = False}
+            Dim keys As New ProcessStartInfo("xdotool", "key Escape sleep 1 key alt+f sleep 1 key x") With {.UseShellExecute = False}
             For attempt As Integer = 1 To 5
-                Using keys As Process = Process.Start(xdotool)
-                    keys.WaitForExit(30000)
-                End Using
+                For Each xdotool As ProcessStartInfo In {focus, keys}
+                    Using call_ As Process = Process.Start(xdotool)
+                        call_.WaitForExit(30000)
+                    End Using
+                Next
                 If program.WaitForExit(5000) Then Exit For
             Next
             Assert.True(program.HasExited, "the program is still running")
